@@ -1,0 +1,3 @@
+Public Class opezyeegg
+
+End Class
