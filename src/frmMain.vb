@@ -276,6 +276,7 @@ Public Class frmMain
             btnAbout.Location = New Point(345, 335)
             grpConsole.Size = New Size(484, 173)
             txtConsoleOutput.Size = New Size(472, 151)
+            btnTagEdit.Text = "Open &Tag Editor"
             tageditflag = False
         End If
 
