@@ -330,10 +330,10 @@ Public Class frmMain
             taggenre = txtGenre.Text
 
             If chkGap.Checked Then
-                ' Passed to AtomicParsley as the literal text "True" or "False".
-                taggap = "True"
+                ' Passed to AtomicParsley in lower case, since it reads "False" as true.
+                taggap = "true"
             Else
-                taggap = "False"
+                taggap = "false"
             End If
 
             If Not brandingtag Then
