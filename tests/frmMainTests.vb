@@ -15,11 +15,10 @@ Public Class frmMainTests
         If main IsNot Nothing Then main.Dispose()
     End Sub
 
-    Private Function Start() As frmMain
+    Private Sub Start()
         main = New frmMain
         main.Show()
-        Return main
-    End Function
+    End Sub
 
     ' Runs action and returns the modal dialog it opened, if any, after pressing its OK button.
     Private Function DialogOf(ByVal action As Action) As Form
