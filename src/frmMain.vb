@@ -90,10 +90,13 @@ Public Class frmMain
         m_OutputThread.Start()
 
         ' Blocks the caller until the tool exits while still pumping UI messages. The conversion
-        ' steps rely on this, since each tool reads the file left by the previous one.
+        ' steps rely on this, since each tool reads the file left by the previous one. Convert is
+        ' disabled meanwhile, so a second click cannot start a nested run.
+        btnConvert.Enabled = False
         Do While m_Process.HasExited = False
             Application.DoEvents()
         Loop
+        btnConvert.Enabled = True
 
 
     End Sub

@@ -147,7 +147,16 @@ Public Class frmMainTests
     Public Sub AudioOnlyMakesAGaplessM4a()
         Dim output As String = Path.Combine(Path.GetTempPath(), "YouTube2iPod-out.m4a")
         Start()
+        ' A second click on Convert while the first tool runs starts no nested conversion.
+        Dim clicked As Boolean = False
+        AddHandler main.txtConsoleOutput.TextChanged, Sub()
+                                                          If clicked Then Return
+                                                          clicked = True
+                                                          main.btnConvert.PerformClick()
+                                                      End Sub
         Convert(output)
+        ' ffmpeg stands in for four of the five tools, and each tool runs once.
+        Assert.Equal(4, System.Text.RegularExpressions.Regex.Matches(main.txtConsoleOutput.Text, "ffmpeg version").Count)
         Assert.Equal("audio", Run("ffprobe", "-v error -show_entries stream=codec_type -of csv=p=0 """ & output & """").Trim())
         Dim tags As String = Run("AtomicParsley", """" & output & """ -t")
         Assert.Contains("Atom ""©cmt"" contains: Converted with YouTube2iPod Version: 1.0.0.0", tags)
