@@ -64,7 +64,8 @@ Public Class frmMain
 
     Private Sub runcmd(ByVal text As String, Optional ByVal arg As String = "")
 
-
+        ' The previous tool has exited and its output has been read, so it is released here.
+        If m_Process IsNot Nothing Then m_Process.Close()
         m_Process = New Process()
 
         With m_Process.StartInfo
@@ -89,11 +90,11 @@ Public Class frmMain
         m_OutputThread.IsBackground = True
         m_OutputThread.Start()
 
-        ' Blocks the caller until the tool exits while still pumping UI messages. The conversion
-        ' steps rely on this, since each tool reads the file left by the previous one. Convert is
-        ' disabled meanwhile, so a second click cannot start a nested run.
+        ' Blocks the caller until the tool exits and its output has been read, while still pumping
+        ' UI messages. The conversion steps rely on this, since each tool reads the file left by the
+        ' previous one. Convert is disabled meanwhile, so a second click cannot start a nested run.
         btnConvert.Enabled = False
-        Do While m_Process.HasExited = False
+        Do While m_Process.HasExited = False OrElse m_OutputThread.IsAlive OrElse m_ErrorThread.IsAlive
             Application.DoEvents()
         Loop
         btnConvert.Enabled = True

@@ -162,6 +162,8 @@ Public Class frmMainTests
         Assert.Contains("Atom ""©cmt"" contains: Converted with YouTube2iPod Version: 1.0.0.0", tags)
         Assert.Contains("Atom ""pgap"" contains: true", tags)
         Assert.Contains("Stream mapping:", main.txtConsoleOutput.Text)
+        ' Each tool's output is shown to its last line, before the next tool starts.
+        Assert.Contains("Finished writing to temp file.", main.txtConsoleOutput.Text)
         Assert.Contains("Processing complete, you can now import this audio to iTunes", main.txtConsoleOutput.Text)
         Assert.False(File.Exists("tmp.mp4") OrElse File.Exists("tmp.aac"))
     End Sub
