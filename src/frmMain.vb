@@ -36,7 +36,6 @@ Public Class frmMain
     Private m_Process As Process
     Private m_OutputThread As Thread
     Private m_ErrorThread As Thread
-    Private m_TextToAdd As String
 
     Private Sub StreamInput(ByVal Text As String)
         m_Process.StandardInput.WriteLine(Text)
@@ -147,16 +146,14 @@ Public Class frmMain
     End Sub
 
     Private Sub AddText(ByVal Text As String)
-        ' Must store text globally, as only the UI thread may acces the form (and its underlying textbox)
-        m_TextToAdd = Text
-        ' Run AddTextToTextbox on UI thread
-        Me.Invoke(New MethodInvoker(AddressOf Me.AddTextToTextBox))
+        ' Run AddTextToTextbox on UI thread, as only it may acces the form (and its underlying textbox)
+        Me.Invoke(New Action(Of String)(AddressOf Me.AddTextToTextBox), Text)
     End Sub
 
-    Private Sub AddTextToTextBox()
+    Private Sub AddTextToTextBox(ByVal Text As String)
 
 
-        txtConsoleOutput.AppendText(m_TextToAdd & vbCrLf)
+        txtConsoleOutput.AppendText(Text & vbCrLf)
         ' Keeps the caret at the end, so output the user has not scrolled past stays in view.
         txtConsoleOutput.SelectionStart = txtConsoleOutput.Text.Length
     End Sub
