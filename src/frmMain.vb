@@ -520,20 +520,23 @@ Public Class frmMain
         'If User has chosen to check for binaries
         'then notify what binaries are missing
         If checkexe Then
-            ' This is an ElseIf chain, so only the first missing tool is reported and handled. For
-            ' example, if both AtomicParsley.exe and faad.exe are missing, only tagging is
-            ' disabled.
+            ' A missing ffmpeg.exe or mp4creator.exe closes the program. Otherwise a missing
+            ' AtomicParsley.exe disables tagging, and then a missing faad.exe or MP4Box.exe disables
+            ' Audio Only.
             If Not System.IO.File.Exists("external\ffmpeg.exe") Then
                 MessageBox.Show("ffmpeg.exe can't be found, please ensure a copy is located in the ""External"" folder. Program will now close", "Missing FFMPEG Executable", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Application.Exit()
+                Exit Sub
             ElseIf Not System.IO.File.Exists("external\mp4creator.exe") Then
                 MessageBox.Show("mp4creator.exe can't be found, please ensure a copy is located in the ""External"" folder. Program will now close", "Missing MP4 Creator Executable", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Application.Exit()
+                Exit Sub
             ElseIf Not System.IO.File.Exists("external\AtomicParsley.exe") Then
                 MessageBox.Show("AtomicParsley.exe can't be found, please ensure a copy is located in the ""External"" folder. Tagging options have been disabled for this session", "Missing Atomic Parsley Executable", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 chkTag.Enabled = False
                 notags = True
-            ElseIf Not System.IO.File.Exists("external\faad.exe") Then
+            End If
+            If Not System.IO.File.Exists("external\faad.exe") Then
                 MessageBox.Show("faad.exe can't be found, please ensure a copy is located in the ""External"" folder. ""Audio Only"" option has been disabled for this session", "Missing faad Executable", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 SaveFileDialog.Filter = "MPEG 4 File|*.mp4|All Files|*.*"
                 ConvertTo = "AV"

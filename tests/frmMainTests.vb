@@ -20,22 +20,23 @@ Public Class frmMainTests
         main.Show()
     End Sub
 
-    ' Runs action and returns the modal dialog it opened, if any, after pressing its OK button.
+    ' Runs action, pressing the OK button of each modal dialog it opens, and returns the first of them, if any.
     Private Function DialogOf(ByVal action As Action) As Form
-        Dim shown As Form = Nothing
+        Dim answered As New List(Of Form)
         Dim timer As New Timer With {.Interval = 100}
         AddHandler timer.Tick, Sub()
                                    For Each f As Form In Application.OpenForms
-                                       If f.Modal Then shown = f
+                                       If f.Modal AndAlso Not answered.Contains(f) Then
+                                           answered.Add(f)
+                                           If f.AcceptButton IsNot Nothing Then f.AcceptButton.PerformClick() Else f.Close()
+                                           Exit For
+                                       End If
                                    Next
-                                   If shown Is Nothing Then Return
-                                   timer.Stop()
-                                   If shown.AcceptButton IsNot Nothing Then shown.AcceptButton.PerformClick() Else shown.Close()
                                End Sub
         timer.Start()
         action()
         timer.Dispose()
-        Return shown
+        Return answered.FirstOrDefault()
     End Function
 
     ' Runs a program of the machine's and returns what it printed.
@@ -115,6 +116,13 @@ Public Class frmMainTests
         Assert.False(main.radAudio.Enabled)
         Assert.True(main.radVidAud.Checked)
         Assert.True(main.chkTag.Enabled)
+
+        ' With AtomicParsley.exe missing as well, both tagging and Audio Only are disabled.
+        File.Delete(Path.Combine(folder, "external\AtomicParsley.exe"))
+        main.Dispose()
+        Assert.Equal("Missing Atomic Parsley Executable", DialogOf(Sub() Start()).Text)
+        Assert.False(main.chkTag.Enabled)
+        Assert.False(main.radAudio.Enabled)
         Environment.CurrentDirectory = stubs
         Directory.Delete(folder, True)
     End Sub
