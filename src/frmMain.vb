@@ -374,12 +374,6 @@ Public Class frmMain
                 If System.IO.File.Exists("tmp.mp4") Then
                     System.IO.File.Delete("tmp.mp4")
                 End If
-
-                ' File.Move throws if the destination already exists, so the old output is removed
-                ' before the run.
-                If System.IO.File.Exists(outputfile) Then
-                    System.IO.File.Delete(outputfile)
-                End If
                 ' Copies the audio and video streams into an MP4 container without re-encoding.
                 runcmd("external\ffmpeg.exe", "-i """ & inputfile & """ -acodec copy -vcodec copy tmp.mp4")
                 runcmd("external\faad.exe", "-a tmp.aac tmp.mp4")
@@ -398,22 +392,21 @@ Public Class frmMain
                 End If
                 runcmd("external\mp4creator.exe", "-optimize tmp.mp4")
                 If System.IO.File.Exists("tmp.mp4") Then
-                    ' If an earlier tool produced no tmp.mp4, nothing is moved, but the completion
-                    ' message below is still added.
+                    ' If an earlier tool produced no tmp.mp4, the old output stays and no completion
+                    ' message is added. File.Move throws if the destination already exists, so the
+                    ' old output is removed only now.
+                    If System.IO.File.Exists(outputfile) Then
+                        System.IO.File.Delete(outputfile)
+                    End If
                     System.IO.File.Move("tmp.mp4", outputfile)
+                    AddText("Processing complete, you can now import this audio to iTunes")
                 End If
-                AddText("Processing complete, you can now import this audio to iTunes")
 
             ElseIf ConvertTo = "AV" Then
 
                 If System.IO.File.Exists("tmp.mp4") Then
                     System.IO.File.Delete("tmp.mp4")
                 End If
-
-                If System.IO.File.Exists(outputfile) Then
-                    System.IO.File.Delete(outputfile)
-                End If
-
 
                 runcmd("external\ffmpeg.exe", "-i """ & inputfile & """ -acodec copy -vcodec copy tmp.mp4")
 
@@ -423,9 +416,12 @@ Public Class frmMain
 
                 runcmd("external\mp4creator.exe", "-optimize tmp.mp4")
                 If System.IO.File.Exists("tmp.mp4") Then
+                    If System.IO.File.Exists(outputfile) Then
+                        System.IO.File.Delete(outputfile)
+                    End If
                     System.IO.File.Move("tmp.mp4", outputfile)
+                    AddText("Processing complete, you can now import this video to iTunes")
                 End If
-                AddText("Processing complete, you can now import this video to iTunes")
 
             Else
 
