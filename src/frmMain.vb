@@ -388,7 +388,7 @@ Public Class frmMain
                 End If
                 ' notags is set only at startup, when AtomicParsley.exe is missing.
                 If Not notags Then
-                    runcmd("external\AtomicParsley.exe", "tmp.mp4 " & tagargs & "")
+                    runcmd("external\AtomicParsley.exe", "tmp.mp4 " & tagargs)
                 End If
                 runcmd("external\mp4creator.exe", "-optimize tmp.mp4")
                 If System.IO.File.Exists("tmp.mp4") Then
@@ -411,7 +411,7 @@ Public Class frmMain
                 runcmd("external\ffmpeg.exe", "-i """ & inputfile & """ -acodec copy -vcodec copy tmp.mp4")
 
                 If Not notags Then
-                    runcmd("external\AtomicParsley.exe", "tmp.mp4 " & tagargs & "")
+                    runcmd("external\AtomicParsley.exe", "tmp.mp4 " & tagargs)
                 End If
 
                 runcmd("external\mp4creator.exe", "-optimize tmp.mp4")
@@ -502,7 +502,7 @@ Public Class frmMain
             End If
         Next
 
-        Me.Text = title & " - Version: " & Version & ""
+        Me.Text = title & " - Version: " & Version
         ' The designer lays the form out expanded with the tag editor. Startup collapses it to 520
         ' wide.
         Me.Size = New Size(520, 397)
