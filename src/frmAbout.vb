@@ -5,7 +5,7 @@ Public Class frmAbout
     ''' </summary>
     Private Sub frmAbout_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        lblTitle.Text = My.Application.Info.Title.ToString
+        lblTitle.Text = My.Application.Info.Title
         lblVersion.Text = "Version: " & My.Application.Info.Version.ToString
 
     End Sub

@@ -13,7 +13,7 @@ Public Class frmMain
 
     End Sub
     Private Version As String = My.Application.Info.Version.ToString
-    Private title As String = My.Application.Info.Title.ToString
+    Private title As String = My.Application.Info.Title
     Private tageditflag As Boolean = False
     Private tags As Boolean = False
     Private tagargs As String = ""
